@@ -12,7 +12,7 @@ Public Class パレット
 
         Dim WST As System.Diagnostics.Stopwatch = System.Diagnostics.Stopwatch.StartNew()
         ' Any runtime error jumps straight to L0, so a failed fetch, file write or browser launch
-        ' ends the call without a message.
+        ' ends the call with the error's message.
         On Error GoTo L0
         ' The current law is kept so NEXT and PREV can reissue Process with only a new article
         ' number.
@@ -62,6 +62,7 @@ Public Class パレット
             CType(IE, IWebBrowser2).Navigate(lURL, vFlags, vTargetFrameName, vPostData, vheaders)
         End If '==============================================================================
 L0:
+        If Err.Number <> 0 Then MsgBox(Err.Description, vbMsgBoxSetForeground, "租税法令参照パレット４")
         Dim Elapsed As String = Str(Math.Round(WST.Elapsed.TotalMilliseconds())) & "ms"
     End Sub
     Public Function LeftMost(ByVal str As String) As String '1文字をLeft文字列を返す
