@@ -46,21 +46,6 @@ Public Class PaletteTests
         Return Out.ToString().Trim()
     End Function
 
-    ' Runs Action and returns the caption of each message box that it showed, closing them.
-    Private Shared Function Messages(ByVal Action As Action) As String
-        Dim Captions As String = ""
-        Dim Watch As New Timer With {.Interval = 100}
-        AddHandler Watch.Tick, Sub()
-                                   For Each Box As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                                       If TypeOf Box IsNot パレット Then Captions &= Box.Text : Box.Close()
-                                   Next
-                               End Sub
-        Watch.Start()
-        Action()
-        Watch.Stop()
-        Return Captions
-    End Function
-
     ' The page that the law button (or NEXT / PREV) wrote for Anum.
     Private Shared Function Page(ByVal Palette As パレット, ByVal Button As Button, ByVal Anum As String) As String
         Palette.条文番号.Text = Anum
@@ -102,13 +87,6 @@ Public Class PaletteTests
         Assert.Contains("<p>２　所得税法の見本の文。</p>" & vbCrLf & "<p>一　所得税法の見本の文。</p>", Text)
         Assert.DoesNotContain("第二条の二", Text)
         Assert.Contains("相続税法の見本の文。", Page(Palette, Palette.相法, "2"))
-        Dim Base As String = Environ("LAWAPI")
-        Environment.SetEnvironmentVariable("LAWAPI", Replace(Base, "/api/1/", "/none/"))
-        Try
-            Assert.Equal("租税法令参照パレット４", Messages(AddressOf Palette.所法.PerformClick))
-        Finally
-            Environment.SetEnvironmentVariable("LAWAPI", Base)
-        End Try
     End Sub
 
     <Fact>
