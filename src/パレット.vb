@@ -1,7 +1,7 @@
 Option Explicit On
 
 Imports System.Reflection
-Imports SHDocVw  ' IWebBrowser2
+Imports SHDocVw  ' InternetExplorer
 
 Public Class パレット
     Dim CurrentAN As String, FormerAN As String, LatterAN As String
@@ -32,14 +32,9 @@ Public Class パレット
             IE.Visible = True
             ' The browser window is brought in front of the palette.
             SetForegroundWindow(IE.HWND)
-            ' IE is given a file URL built from the path, not the raw Windows path.
-            Dim lURL As String = ConvertURL(datFile)
-            ' Missing.Value leaves each optional Navigate argument unset.
-            Dim vFlags As Object = Missing.Value
-            Dim vTargetFrameName As Object = Missing.Value
-            Dim vPostData As Object = Missing.Value
-            Dim vheaders As Object = Missing.Value
-            CType(IE, IWebBrowser2).Navigate(lURL, vFlags, vTargetFrameName, vPostData, vheaders)
+            ' IE is given a file URL built from the path, not the raw Windows path. Missing.Value
+            ' leaves each optional Navigate argument unset.
+            IE.Navigate(ConvertURL(datFile), Missing.Value, Missing.Value, Missing.Value, Missing.Value)
         Else '=======================================
             ' Whole-law mode links to the online page by law id and ignores the article number.
             TargetURL = "https://elaws.e-gov.go.jp/document?lawid=" & Lcode
@@ -54,12 +49,7 @@ Public Class パレット
             IE.Visible = True
             SetForegroundWindow(IE.HWND)
             Dim st As Object = CreateObject("WScript.Shell")
-            Dim lURL As String = TargetURL
-            Dim vFlags As Object = Missing.Value
-            Dim vTargetFrameName As Object = Missing.Value
-            Dim vPostData As Object = Missing.Value
-            Dim vheaders As Object = Missing.Value
-            CType(IE, IWebBrowser2).Navigate(lURL, vFlags, vTargetFrameName, vPostData, vheaders)
+            IE.Navigate(TargetURL, Missing.Value, Missing.Value, Missing.Value, Missing.Value)
         End If '==============================================================================
 L0:
         If Err.Number <> 0 Then MsgBox(Err.Description, vbMsgBoxSetForeground, "租税法令参照パレット４")
@@ -420,12 +410,7 @@ L0:
     Private Sub その他_Click(sender As Object, e As EventArgs) Handles その他.Click
         Dim IE As SHDocVw.IWebBrowser2 = CreateObject("InternetExplorer.Application", "")
         IE.Visible = True
-        Dim lURL As String = "https://elaws.e-gov.go.jp/search/elawsSearch/elaws_search/lsg0100/"
-        Dim vFlags As Object = Missing.Value
-        Dim vTargetFrameName As Object = Missing.Value
-        Dim vPostData As Object = Missing.Value
-        Dim vheaders As Object = Missing.Value
-        IE.Navigate(lURL, vFlags, vTargetFrameName, vPostData, vheaders)
+        IE.Navigate("https://elaws.e-gov.go.jp/search/elawsSearch/elaws_search/lsg0100/", Missing.Value, Missing.Value, Missing.Value, Missing.Value)
     End Sub
     Private Sub パレット_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         ' Only a path set by Process contains this name, so an unset datFile skips the deletion.
